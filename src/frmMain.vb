@@ -189,7 +189,7 @@ Public Class frmMain
             ' latitude in radians. CInt rounds the time zone to a whole number, halves to even, so
             ' a zone of 5.5 would be passed as 6.
             Dim lResult As (UTInDecimalHrs As Double, GSTinDecimalHrs As Double, LSTinDecimalHrs As Double, AltInDecimalDegs As Double, AzInDecimalDegs As Double) =
-                conv.a(lRAInDecimalHrs, lDecInDecimalDegs, mUnitTestLongitude, lLatInRads,
+                conv.convertRaDecToAltAz(lRAInDecimalHrs, lDecInDecimalDegs, mUnitTestLongitude, lLatInRads,
                        mUnitTestLocalDateTime.Day, mUnitTestLocalDateTime.Month, mUnitTestLocalDateTime.Year,
                        lLocalTimeInDecimalHrs, mUnitTestDS, CInt(mUnitTestTZ))
 
@@ -257,8 +257,9 @@ Public Class frmMain
 
             Cursor = Cursors.WaitCursor
 
-            ' Roughly 1,800 Dec steps by 240 RA steps, each a call to conv.a whose result is not
-            ' checked. An exception ends the whole sweep and is reported with this method's name.
+            ' Roughly 1,800 Dec steps by 240 RA steps, each a call to conv.convertRaDecToAltAz whose
+            ' result is not checked. An exception ends the whole sweep and is reported with this
+            ' method's name.
             For lDecDegs = -90 To 90 Step 0.1
 
                 For lRAHrs = 0 To 24 Step 0.1
@@ -268,7 +269,7 @@ Public Class frmMain
                     ' explicit Refresh.
                     txtLoopTest.Refresh()
 
-                    lResult = conv.a(lRAHrs, lDecDegs, mUnitTestLongitude, lLatInRads,
+                    lResult = conv.convertRaDecToAltAz(lRAHrs, lDecDegs, mUnitTestLongitude, lLatInRads,
                                      mUnitTestLocalDateTime.Day, mUnitTestLocalDateTime.Month, mUnitTestLocalDateTime.Year,
                                      lLocalTimeInDecimalHrs, mUnitTestDS, CInt(mUnitTestTZ))
 
