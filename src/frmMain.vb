@@ -168,7 +168,6 @@ Public Class frmMain
     ''' </summary>
     Private Sub runTest(Optional ByVal pDisplayResults As Boolean = True)
 
-        Dim lLatInRads As Double
         Dim lLocalTimeInDecimalHrs As Double
         Dim lRAInDecimalHrs As Double
         Dim lDecInDecimalDegs As Double
@@ -178,18 +177,17 @@ Public Class frmMain
 
         Try
 
-            lLatInRads = util.degreesToRads(mUnitTestLatitude)               'Convert the Lat from dec degrees to rads of arc
             lLocalTimeInDecimalHrs = util.hmsToDecimal(mUnitTestLocalDateTime.Hour, mUnitTestLocalDateTime.Minute, mUnitTestLocalDateTime.Second)
             lRAInDecimalHrs = util.hmsToDecimal(mUnitTestRAHrs, munitTestRAMins, mUnitTestRASecs)
             ' Declination degrees, minutes and seconds go through the same base-60 sum as hours.
             ' The North/South field is only shown and adds no sign.
             lDecInDecimalDegs = util.hmsToDecimal(mUnitTestDecDegs, mUnitTestDecMins, mUnitTestDecSecs)
 
-            ' Units differ by argument: RA in decimal hours, Dec and longitude in decimal degrees,
-            ' latitude in radians. CInt rounds the time zone to a whole number, halves to even, so
+            ' Units differ by argument: RA in decimal hours, Dec, longitude and latitude in decimal
+            ' degrees. CInt rounds the time zone to a whole number, halves to even, so
             ' a zone of 5.5 would be passed as 6.
             Dim lResult As (UTInDecimalHrs As Double, GSTinDecimalHrs As Double, LSTinDecimalHrs As Double, AltInDecimalDegs As Double, AzInDecimalDegs As Double) =
-                conv.convertRaDecToAltAz(lRAInDecimalHrs, lDecInDecimalDegs, mUnitTestLongitude, lLatInRads,
+                conv.convertRaDecToAltAz(lRAInDecimalHrs, lDecInDecimalDegs, mUnitTestLongitude, mUnitTestLatitude,
                        mUnitTestLocalDateTime.Day, mUnitTestLocalDateTime.Month, mUnitTestLocalDateTime.Year,
                        lLocalTimeInDecimalHrs, mUnitTestDS, CInt(mUnitTestTZ))
 
@@ -243,7 +241,6 @@ Public Class frmMain
     End Sub
     Private Sub btnLooopTest_Click(sender As Object, e As EventArgs) Handles btnLooopTest.Click
 
-        Dim lLatInRads As Double
         Dim lLocalTimeInDecimalHrs As Double
         Dim lResult As (Double, Double, Double, Double, Double)
         Dim lRAHrs As Double
@@ -251,7 +248,6 @@ Public Class frmMain
 
         Try
 
-            lLatInRads = util.degreesToRads(mUnitTestLatitude)               'Convert the Lat from dec degrees to rads of arc
             lLocalTimeInDecimalHrs = util.hmsToDecimal(mUnitTestLocalDateTime.Hour, mUnitTestLocalDateTime.Minute, mUnitTestLocalDateTime.Second)
 
 
@@ -269,7 +265,7 @@ Public Class frmMain
                     ' explicit Refresh.
                     txtLoopTest.Refresh()
 
-                    lResult = conv.convertRaDecToAltAz(lRAHrs, lDecDegs, mUnitTestLongitude, lLatInRads,
+                    lResult = conv.convertRaDecToAltAz(lRAHrs, lDecDegs, mUnitTestLongitude, mUnitTestLatitude,
                                      mUnitTestLocalDateTime.Day, mUnitTestLocalDateTime.Month, mUnitTestLocalDateTime.Year,
                                      lLocalTimeInDecimalHrs, mUnitTestDS, CInt(mUnitTestTZ))
 
