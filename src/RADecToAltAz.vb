@@ -19,7 +19,7 @@ Public Class RADecToAltAz
     ''' <param name="pDS">Decimal hours</param>
     ''' <param name="pTZ">Decimal hours</param>
     ''' <returns></returns>
-    Public Function convertRaDecToAltAz(ByVal pRA As Double, ByVal pDec As Double, ByVal pLongitude As Double, ByVal pLatitude As Double, ByVal pDy As Long, pMn As Long, pYr As Long, ByVal pTm As Double, ByVal pDS As Integer, ByVal pTZ As Integer) As (Double, Double, Double, Double, Double)
+    Public Function convertRaDecToAltAz(ByVal pRA As Double, ByVal pDec As Double, ByVal pLongitude As Double, ByVal pLatitude As Double, ByVal pDy As Long, pMn As Long, pYr As Long, ByVal pTm As Double, ByVal pDS As Integer, ByVal pTZ As Double) As (Double, Double, Double, Double, Double)
         ' Returns (UT hours, Greenwich sidereal hours, local sidereal hours, altitude degrees,
         ' azimuth degrees). If anything throws, the message box is shown and every item comes back
         ' as zero.
@@ -56,7 +56,7 @@ Public Class RADecToAltAz
     ''' <param name="pYr"></param>
     ''' <param name="pLocalTm">Decimal Hours</param>
     ''' <returns>3 dec hrs</returns>
-    Private Function convertLocalTimeToLST(ByVal pDs As Integer, ByVal pTz As Integer, ByVal pLongitude As Double, ByVal pDy As Integer, pMn As Integer, pYr As Integer, ByVal pLocalTm As Double) As (Double, Double, Double)
+    Private Function convertLocalTimeToLST(ByVal pDs As Integer, ByVal pTz As Double, ByVal pLongitude As Double, ByVal pDy As Integer, pMn As Integer, pYr As Integer, ByVal pLocalTm As Double) As (Double, Double, Double)
         Try
             Dim vJulian = julianIAUDate(pDy, pMn, pYr)
             ' 2415020 + 36525 = 2451545, so this gives Julian centuries from J2000.0, negative

@@ -184,12 +184,11 @@ Public Class frmMain
             lDecInDecimalDegs = util.hmsToDecimal(mUnitTestDecDegs, mUnitTestDecMins, mUnitTestDecSecs)
 
             ' Units differ by argument: RA in decimal hours, Dec, longitude and latitude in decimal
-            ' degrees. CInt rounds the time zone to a whole number, halves to even, so
-            ' a zone of 5.5 would be passed as 6.
+            ' degrees, time zone in decimal hours.
             Dim lResult As (UTInDecimalHrs As Double, GSTinDecimalHrs As Double, LSTinDecimalHrs As Double, AltInDecimalDegs As Double, AzInDecimalDegs As Double) =
                 conv.convertRaDecToAltAz(lRAInDecimalHrs, lDecInDecimalDegs, mUnitTestLongitude, mUnitTestLatitude,
                        mUnitTestLocalDateTime.Day, mUnitTestLocalDateTime.Month, mUnitTestLocalDateTime.Year,
-                       lLocalTimeInDecimalHrs, mUnitTestDS, CInt(mUnitTestTZ))
+                       lLocalTimeInDecimalHrs, mUnitTestDS, mUnitTestTZ)
 
             If pDisplayResults Then
                 util.decimalToHMS(lResult.AltInDecimalDegs, D, M, S)
@@ -267,7 +266,7 @@ Public Class frmMain
 
                     lResult = conv.convertRaDecToAltAz(lRAHrs, lDecDegs, mUnitTestLongitude, mUnitTestLatitude,
                                      mUnitTestLocalDateTime.Day, mUnitTestLocalDateTime.Month, mUnitTestLocalDateTime.Year,
-                                     lLocalTimeInDecimalHrs, mUnitTestDS, CInt(mUnitTestTZ))
+                                     lLocalTimeInDecimalHrs, mUnitTestDS, mUnitTestTZ)
 
                 Next
             Next

@@ -3,18 +3,21 @@ Public Class ConversionTests
 
     ''' <summary>
     ''' Local 23:00 in zone -5 is UT 04:00 on the next day, which takes the next-day branch; the
-    ''' same instant given as local 04:00 in zone 0 on that next day takes no branch.
+    ''' same instant given as local 04:00 in zone 0 on that next day takes no branch, and so does
+    ''' local 22:30 in the half-hour zone -5.5.
     ''' </summary>
     <Fact>
     Public Sub ConvertGivesTheSameSkyForTheSameInstantAcrossADayWrap()
         Dim conv As New RADecToAltAz
-        Dim vWrapped = conv.convertRaDecToAltAz(18.6, 38.78, -1.838889, 51.758333, 20, 8, 2020, 23, 0, -5)
         Dim vPlain = conv.convertRaDecToAltAz(18.6, 38.78, -1.838889, 51.758333, 21, 8, 2020, 4, 0, 0)
-        Assert.Equal(4, vWrapped.Item1, 6)
-        Assert.Equal(vPlain.Item2, vWrapped.Item2, 6)
-        Assert.Equal(vPlain.Item3, vWrapped.Item3, 6)
-        Assert.Equal(vPlain.Item4, vWrapped.Item4, 6)
-        Assert.Equal(vPlain.Item5, vWrapped.Item5, 6)
+        For Each vWrapped In {conv.convertRaDecToAltAz(18.6, 38.78, -1.838889, 51.758333, 20, 8, 2020, 23, 0, -5),
+                              conv.convertRaDecToAltAz(18.6, 38.78, -1.838889, 51.758333, 20, 8, 2020, 22.5, 0, -5.5)}
+            Assert.Equal(4, vWrapped.Item1, 6)
+            Assert.Equal(vPlain.Item2, vWrapped.Item2, 6)
+            Assert.Equal(vPlain.Item3, vWrapped.Item3, 6)
+            Assert.Equal(vPlain.Item4, vWrapped.Item4, 6)
+            Assert.Equal(vPlain.Item5, vWrapped.Item5, 6)
+        Next
     End Sub
 
     <Fact>
