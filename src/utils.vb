@@ -10,8 +10,9 @@ Public Class utils
         radsToDegrees = RADS * pRads
     End Function
     ''' <summary>
-    ''' Sign is carried on pHr only; minutes and seconds are always non-negative, and seconds are
-    ''' truncated, not rounded, to hundredths. 1.5 gives 1, 30, 0.
+    ''' Sign is carried on the first part that is not zero, as hmsToDecimal reads it, the others
+    ''' are non-negative; seconds are truncated, not rounded, to hundredths. 1.5 gives 1, 30, 0
+    ''' and -0.5 gives 0, -30, 0.
     ''' </summary>
     Public Sub decimalToHMS(ByVal pDec As Double, ByRef pHr As Integer, ByRef pMin As Integer, ByRef pSec As Double)
         Dim vSign As Integer = Math.Sign(pDec)
@@ -20,7 +21,13 @@ Public Class utils
         Dim vTmp As Double = (vDec - pHr) * 60
         pMin = Int(vTmp)
         pSec = Int(((vTmp - pMin) * 6000)) / 100
-        pHr *= vSign
+        If pHr <> 0 Then
+            pHr *= vSign
+        ElseIf pMin <> 0 Then
+            pMin *= vSign
+        Else
+            pSec *= vSign
+        End If
     End Sub
     Public Function hmsToDecimal(ByVal pHr As Integer, ByVal pMin As Integer, ByVal pSec As Double) As Double
         Dim vSign As Integer

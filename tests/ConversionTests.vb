@@ -28,6 +28,8 @@ Public Class ConversionTests
         Dim vHr As Integer, vMin As Integer, vSec As Double
         util.decimalToHMS(-1.5, vHr, vMin, vSec)
         Assert.Equal((-1, 30, 0.0), (vHr, vMin, vSec))
+        util.decimalToHMS(-0.5, vHr, vMin, vSec)
+        Assert.Equal((0, -30, 0.0), (vHr, vMin, vSec))
         ' Seconds are truncated to hundredths: 51.758333 is 51:45:29.9988.
         util.decimalToHMS(51.758333, vHr, vMin, vSec)
         Assert.Equal((51, 45, 29.99), (vHr, vMin, vSec))
