@@ -31,8 +31,8 @@ Public Class RADecToAltAz
             vHA = hourAngle(pRA, vLST.Item2, pLongitude)
             vDec = util.degreesToRads(pDec)
             ' Hours times 15 gives degrees: an hour angle of 2 h is 30°, about 0.5236 rad.
-            vAz = util.degreesToRads(vHA * 15)
-            Dim vAzAlt = equatorialToHorizontal(vAz, vDec, util.degreesToRads(pLatitude))
+            vHA = util.degreesToRads(vHA * 15)
+            Dim vAzAlt = equatorialToHorizontal(vHA, vDec, util.degreesToRads(pLatitude))
             vAlt = util.radsToDegrees(vAzAlt.Item2)
             vAz = util.radsToDegrees(vAzAlt.Item1)
             Return (vLST.Item1, vLST.Item2, vLST.Item3, vAlt, vAz)
@@ -69,9 +69,9 @@ Public Class RADecToAltAz
             Dim ST = util.normalise0to24(g1 + g2) ' degrees
             ' Local time less daylight saving and zone offset gives UT: 2 h local with pTz 10
             ' gives -8, normalised to 16 on the previous day.
-            Dim vDayTwo As Double = pLocalTm - pDs - pTz ' remember the sign pDs and pTz have + when going east and - going west from Grw.
+            Dim vUT As Double = pLocalTm - pDs - pTz ' remember the sign pDs and pTz have + when going east and - going west from Grw.
             Dim vDayIndicator As Integer
-            util.normalise0to24withDay(vDayTwo, vDayIndicator)
+            util.normalise0to24withDay(vUT, vDayIndicator)
             ' Each day the UT date moves shifts sidereal time at 0h UT by 24 × 0.00273790935 ≈
             ' 0.0657 h, about 3 min 57 s.
             If vDayIndicator = 1 Then ' adjust the start time to the previous day
@@ -82,12 +82,12 @@ Public Class RADecToAltAz
             End If
 
             ' A solar hour is 1.002737908 sidereal hours, so 6 h of UT adds about 6.0164 h.
-            Dim vSiderealTime = vDayTwo * 1.002737908 + ST ' sidereal time as measured from Greenwich; at 0 the the vernal equinox
+            Dim vSiderealTime = vUT * 1.002737908 + ST ' sidereal time as measured from Greenwich; at 0 the the vernal equinox
             vSiderealTime = util.normalise0to24(vSiderealTime)
             ' Longitude is added as given; 150° becomes 10 h.
             Dim LST = vSiderealTime + pLongitude / 15 ' degrees / 15 --> hrs
             LST = util.normalise0to24(LST)
-            Return (vDayTwo, vSiderealTime, LST)
+            Return (vUT, vSiderealTime, LST)
         Catch ex As Exception
             util.Err(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Try
@@ -139,24 +139,24 @@ Public Class RADecToAltAz
     ''' <summary>
     ''' Convert Equatorial co-ordinates to horizontal co-ordinates 
     ''' </summary>
-    ''' <param name="pAzEquatorial">Radians; Bearing in equatorial co-ordinates up from the north point.</param>
+    ''' <param name="pHourAngle">Radians; hour angle, measured westward from the meridian.</param>
     ''' <param name="pDecEquatorial">Radians; Declination in equatorial co-ordinates.</param>
     ''' <param name="pLatitude">Radians</param>
     ''' <returns>Radians</returns>
-    Private Function equatorialToHorizontal(ByVal pAzEquatorial As Double, ByVal pDecEquatorial As Double, ByVal pLatitude As Double) As (Double, Double)
+    Private Function equatorialToHorizontal(ByVal pHourAngle As Double, ByVal pDecEquatorial As Double, ByVal pLatitude As Double) As (Double, Double)
         Try
-            ' This is the altitude: sin(alt) = sin δ sin φ + cos δ cos φ cos H, within -π/2..π/2.
-            Dim vZenith As Double = Math.Asin(Math.Sin(pDecEquatorial) * Math.Sin(pLatitude) + Math.Cos(pDecEquatorial) * Math.Cos(pLatitude) * Math.Cos(pAzEquatorial))
+            ' sin(alt) = sin δ sin φ + cos δ cos φ cos H, within -π/2..π/2.
+            Dim vAlt As Double = Math.Asin(Math.Sin(pDecEquatorial) * Math.Sin(pLatitude) + Math.Cos(pDecEquatorial) * Math.Cos(pLatitude) * Math.Cos(pHourAngle))
             ' Acos gives 0..π measured from north. At latitude ±90° or an object at the zenith the
             ' divisor is zero; Double arithmetic then yields NaN or infinity instead of throwing,
             ' so the Catch does not run.
-            Dim vAz As Double = Math.Acos((Math.Sin(pDecEquatorial) - Math.Sin(pLatitude) * Math.Sin(vZenith)) / (Math.Cos(pLatitude) * Math.Cos(vZenith)))
+            Dim vAz As Double = Math.Acos((Math.Sin(pDecEquatorial) - Math.Sin(pLatitude) * Math.Sin(vAlt)) / (Math.Cos(pLatitude) * Math.Cos(vAlt)))
             ' A positive sine of the hour angle puts the object west of the meridian, so the
             ' azimuth is mirrored to 2π minus itself.
-            If Math.Sin(pAzEquatorial) > 0 Then
+            If Math.Sin(pHourAngle) > 0 Then
                 vAz = 360 * 0.017453292519943295 - vAz ' Between PI and 2*PI
             End If
-            Return (vAz, vZenith)
+            Return (vAz, vAlt)
         Catch ex As Exception
             util.Err(ex.Message, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Try
