@@ -154,7 +154,7 @@ Public Class RADecToAltAz
             ' A positive sine of the hour angle puts the object west of the meridian, so the
             ' azimuth is mirrored to 2π minus itself.
             If Math.Sin(pHourAngle) > 0 Then
-                vAz = 360 * 0.017453292519943295 - vAz ' Between PI and 2*PI
+                vAz = 2 * PI - vAz ' Between PI and 2*PI
             End If
             Return (vAz, vAlt)
         Catch ex As Exception
