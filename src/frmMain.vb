@@ -9,7 +9,7 @@ Public Class frmMain
     ''' </summary>
     Private mUnitTestLocalDateTime As Date
     Private mUnitTestRAHrs As Integer
-    Private munitTestRAMins As Integer
+    Private mUnitTestRAMins As Integer
     Private mUnitTestRASecs As Double
     Private mUnitTestDecDegs As Integer
     Private mUnitTestDecMins As Integer
@@ -49,7 +49,7 @@ Public Class frmMain
             mUnitTestTZ = 0
             mUnitTestDS = 1
             mUnitTestRAHrs = 18
-            munitTestRAMins = 36
+            mUnitTestRAMins = 36
             mUnitTestRASecs = 0
             mUnitTestDecDegs = 38
             mUnitTestDecMins = 47
@@ -63,7 +63,7 @@ Public Class frmMain
             txtLocalDate.Text = mUnitTestLocalDateTime.ToLongDateString
             txtLocalTime.Text = mUnitTestLocalDateTime.ToLongTimeString
             txtRAHrs.Text = mUnitTestRAHrs
-            txtRAMins.Text = munitTestRAMins
+            txtRAMins.Text = mUnitTestRAMins
             txtRASecs.Text = mUnitTestRASecs
             txtDecDegs.Text = mUnitTestDecDegs
             txtDecMIns.Text = mUnitTestDecMins
@@ -110,7 +110,7 @@ Public Class frmMain
             mUnitTestTZ = 10
             mUnitTestDS = 0
             mUnitTestRAHrs = 18
-            munitTestRAMins = 36
+            mUnitTestRAMins = 36
             mUnitTestRASecs = 0
             mUnitTestDecDegs = 38
             mUnitTestDecMins = 47
@@ -125,7 +125,7 @@ Public Class frmMain
             txtLocalDate.Text = mUnitTestLocalDateTime.ToLongDateString
             txtLocalTime.Text = mUnitTestLocalDateTime.ToLongTimeString
             txtRAHrs.Text = mUnitTestRAHrs
-            txtRAMins.Text = munitTestRAMins
+            txtRAMins.Text = mUnitTestRAMins
             txtRASecs.Text = mUnitTestRASecs
             txtDecDegs.Text = mUnitTestDecDegs
             txtDecMIns.Text = mUnitTestDecMins
@@ -178,7 +178,7 @@ Public Class frmMain
         Try
 
             lLocalTimeInDecimalHrs = util.hmsToDecimal(mUnitTestLocalDateTime.Hour, mUnitTestLocalDateTime.Minute, mUnitTestLocalDateTime.Second)
-            lRAInDecimalHrs = util.hmsToDecimal(mUnitTestRAHrs, munitTestRAMins, mUnitTestRASecs)
+            lRAInDecimalHrs = util.hmsToDecimal(mUnitTestRAHrs, mUnitTestRAMins, mUnitTestRASecs)
             ' Declination degrees, minutes and seconds go through the same base-60 sum as hours.
             ' The North/South field is only shown and adds no sign.
             lDecInDecimalDegs = util.hmsToDecimal(mUnitTestDecDegs, mUnitTestDecMins, mUnitTestDecSecs)

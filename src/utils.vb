@@ -45,15 +45,15 @@ Public Class utils
     ''' The indicator is -1 after wrapping up from below 0, 1 after wrapping down from above 24,
     ''' otherwise 0; several wraps still give only ±1, and exactly 24 stays 24.
     ''' </summary>
-    Public Sub normalise0to24withDay(ByRef pHr As Double, ByRef pNextPrevousDayIndicator As Double)
-        pNextPrevousDayIndicator = 0
+    Public Sub normalise0to24withDay(ByRef pHr As Double, ByRef pNextPreviousDayIndicator As Double)
+        pNextPreviousDayIndicator = 0
         Do While pHr < 0
             pHr += 24
-            pNextPrevousDayIndicator = -1
+            pNextPreviousDayIndicator = -1
         Loop
         Do While pHr > 24
             pHr = pHr - 24
-            pNextPrevousDayIndicator = 1
+            pNextPreviousDayIndicator = 1
         Loop
     End Sub
     ''' <summary>
