@@ -241,7 +241,6 @@ Public Class frmMain
     Private Sub btnLooopTest_Click(sender As Object, e As EventArgs) Handles btnLooopTest.Click
 
         Dim lLocalTimeInDecimalHrs As Double
-        Dim lResult As (Double, Double, Double, Double, Double)
         Dim lRAHrs As Double
         Dim lDecDegs As Double
 
@@ -264,7 +263,7 @@ Public Class frmMain
                     ' explicit Refresh.
                     txtLoopTest.Refresh()
 
-                    lResult = conv.convertRaDecToAltAz(lRAHrs, lDecDegs, mUnitTestLongitude, mUnitTestLatitude,
+                    conv.convertRaDecToAltAz(lRAHrs, lDecDegs, mUnitTestLongitude, mUnitTestLatitude,
                                      mUnitTestLocalDateTime.Day, mUnitTestLocalDateTime.Month, mUnitTestLocalDateTime.Year,
                                      lLocalTimeInDecimalHrs, mUnitTestDS, mUnitTestTZ)
 

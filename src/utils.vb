@@ -38,8 +38,7 @@ Public Class utils
         Else
             vSign = 1
         End If
-        Dim vNew As Double = (((Math.Abs(pSec) / 60) + Math.Abs(pMin)) / 60 + Math.Abs(pHr)) * vSign
-        hmsToDecimal = vNew
+        hmsToDecimal = (((Math.Abs(pSec) / 60) + Math.Abs(pMin)) / 60 + Math.Abs(pHr)) * vSign
     End Function
     ''' <summary>
     ''' The indicator is -1 after wrapping up from below 0, 1 after wrapping down from above 24,
