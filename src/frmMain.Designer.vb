@@ -40,14 +40,14 @@ Partial Class frmMain
         Me.txtUT = New System.Windows.Forms.TextBox()
         Me.txtGST = New System.Windows.Forms.TextBox()
         Me.txtLoopTest = New System.Windows.Forms.TextBox()
-        Me.btnLooopTest = New System.Windows.Forms.Button()
+        Me.btnLoopTest = New System.Windows.Forms.Button()
         Me.txtVolumeTestResult = New System.Windows.Forms.TextBox()
         Me.cmdVolumeTest = New System.Windows.Forms.Button()
         Me.txtDecNorthSouth = New System.Windows.Forms.TextBox()
         Me.txtRAMins = New System.Windows.Forms.TextBox()
         Me.txtRASecs = New System.Windows.Forms.TextBox()
         Me.txtRAHrs = New System.Windows.Forms.TextBox()
-        Me.txtDecMIns = New System.Windows.Forms.TextBox()
+        Me.txtDecMins = New System.Windows.Forms.TextBox()
         Me.txtDecSecs = New System.Windows.Forms.TextBox()
         Me.txtDecDegs = New System.Windows.Forms.TextBox()
         Me.txtLongitude = New System.Windows.Forms.TextBox()
@@ -102,14 +102,14 @@ Partial Class frmMain
         Me.GroupBox1.Controls.Add(Me.txtUT)
         Me.GroupBox1.Controls.Add(Me.txtGST)
         Me.GroupBox1.Controls.Add(Me.txtLoopTest)
-        Me.GroupBox1.Controls.Add(Me.btnLooopTest)
+        Me.GroupBox1.Controls.Add(Me.btnLoopTest)
         Me.GroupBox1.Controls.Add(Me.txtVolumeTestResult)
         Me.GroupBox1.Controls.Add(Me.cmdVolumeTest)
         Me.GroupBox1.Controls.Add(Me.txtDecNorthSouth)
         Me.GroupBox1.Controls.Add(Me.txtRAMins)
         Me.GroupBox1.Controls.Add(Me.txtRASecs)
         Me.GroupBox1.Controls.Add(Me.txtRAHrs)
-        Me.GroupBox1.Controls.Add(Me.txtDecMIns)
+        Me.GroupBox1.Controls.Add(Me.txtDecMins)
         Me.GroupBox1.Controls.Add(Me.txtDecSecs)
         Me.GroupBox1.Controls.Add(Me.txtDecDegs)
         Me.GroupBox1.Controls.Add(Me.txtLongitude)
@@ -274,14 +274,14 @@ Partial Class frmMain
         Me.txtLoopTest.Size = New System.Drawing.Size(261, 22)
         Me.txtLoopTest.TabIndex = 33
         '
-        'btnLooopTest
+        'btnLoopTest
         '
-        Me.btnLooopTest.Location = New System.Drawing.Point(400, 222)
-        Me.btnLooopTest.Name = "btnLooopTest"
-        Me.btnLooopTest.Size = New System.Drawing.Size(171, 23)
-        Me.btnLooopTest.TabIndex = 32
-        Me.btnLooopTest.Text = "Dec -90 to 90 RA 0 to 24"
-        Me.btnLooopTest.UseVisualStyleBackColor = True
+        Me.btnLoopTest.Location = New System.Drawing.Point(400, 222)
+        Me.btnLoopTest.Name = "btnLoopTest"
+        Me.btnLoopTest.Size = New System.Drawing.Size(171, 23)
+        Me.btnLoopTest.TabIndex = 32
+        Me.btnLoopTest.Text = "Dec -90 to 90 RA 0 to 24"
+        Me.btnLoopTest.UseVisualStyleBackColor = True
         '
         'txtVolumeTestResult
         '
@@ -332,13 +332,13 @@ Partial Class frmMain
         Me.txtRAHrs.Size = New System.Drawing.Size(34, 22)
         Me.txtRAHrs.TabIndex = 25
         '
-        'txtDecMIns
+        'txtDecMins
         '
-        Me.txtDecMIns.Location = New System.Drawing.Point(218, 82)
-        Me.txtDecMIns.Name = "txtDecMIns"
-        Me.txtDecMIns.ReadOnly = True
-        Me.txtDecMIns.Size = New System.Drawing.Size(34, 22)
-        Me.txtDecMIns.TabIndex = 24
+        Me.txtDecMins.Location = New System.Drawing.Point(218, 82)
+        Me.txtDecMins.Name = "txtDecMins"
+        Me.txtDecMins.ReadOnly = True
+        Me.txtDecMins.Size = New System.Drawing.Size(34, 22)
+        Me.txtDecMins.TabIndex = 24
         '
         'txtDecSecs
         '
@@ -568,7 +568,7 @@ Partial Class frmMain
     Friend WithEvents txtRAMins As TextBox
     Friend WithEvents txtRASecs As TextBox
     Friend WithEvents txtRAHrs As TextBox
-    Friend WithEvents txtDecMIns As TextBox
+    Friend WithEvents txtDecMins As TextBox
     Friend WithEvents txtDecSecs As TextBox
     Friend WithEvents txtDecDegs As TextBox
     Friend WithEvents txtLongitude As TextBox
@@ -581,7 +581,7 @@ Partial Class frmMain
     Friend WithEvents cmdVolumeTest As Button
     Friend WithEvents txtVolumeTestResult As TextBox
     Friend WithEvents txtLoopTest As TextBox
-    Friend WithEvents btnLooopTest As Button
+    Friend WithEvents btnLoopTest As Button
     Friend WithEvents Label16 As Label
     Friend WithEvents Label15 As Label
     Friend WithEvents Label14 As Label

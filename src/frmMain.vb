@@ -66,7 +66,7 @@ Public Class frmMain
             txtRAMins.Text = mUnitTestRAMins
             txtRASecs.Text = mUnitTestRASecs
             txtDecDegs.Text = mUnitTestDecDegs
-            txtDecMIns.Text = mUnitTestDecMins
+            txtDecMins.Text = mUnitTestDecMins
             txtDecSecs.Text = mUnitTestDecSecs
             txtDecNorthSouth.Text = mUnitTestDecNorthSouth
             txtTZ.Text = mUnitTestTZ
@@ -128,7 +128,7 @@ Public Class frmMain
             txtRAMins.Text = mUnitTestRAMins
             txtRASecs.Text = mUnitTestRASecs
             txtDecDegs.Text = mUnitTestDecDegs
-            txtDecMIns.Text = mUnitTestDecMins
+            txtDecMins.Text = mUnitTestDecMins
             txtDecSecs.Text = mUnitTestDecSecs
             txtDecNorthSouth.Text = mUnitTestDecNorthSouth
             txtTZ.Text = mUnitTestTZ
@@ -238,7 +238,7 @@ Public Class frmMain
             util.Err(ex.Message, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Try
     End Sub
-    Private Sub btnLooopTest_Click(sender As Object, e As EventArgs) Handles btnLooopTest.Click
+    Private Sub btnLoopTest_Click(sender As Object, e As EventArgs) Handles btnLoopTest.Click
 
         Dim lLocalTimeInDecimalHrs As Double
         Dim lRAHrs As Double

@@ -76,7 +76,7 @@ Public Class FrmMainTests
     Public Sub LoopTestSweepsToCompletion()
         Using f As New frmMain
             f.Show()
-            Click(f, "btnLooopTest")
+            Click(f, "btnLoopTest")
             Assert.Equal("Test completed", Find(f, "txtLoopTest").Text)
         End Using
     End Sub
